@@ -113,7 +113,7 @@ Public Class SearchSettings
     ''' </summary>
     Public Sub LoadSearch(ByVal strFileName As String)
         Dim x As New SearchSettings                 ' Load Settings from XML File
-        x = SearchSettings.LoadFromXML(strFileName) 'Load Settings from XMLFile
+        x = x.LoadFromXML(strFileName) 'Load Settings from XMLFile
 
         'Copy settings from Xml file to the class
         _startpath = x.StartPath

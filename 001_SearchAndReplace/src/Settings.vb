@@ -32,7 +32,7 @@ Public Class Settings
         path = IO.Path.Combine(path, "settings.xml")
         ' Only FileMask is copied from the loaded instance, so this object keeps the file name set
         ' in its constructor.
-        Dim x As Settings = Settings.LoadFromXML(path)
+        Dim x As Settings = Me.LoadFromXML(path)
         'Copy settings from the loaded file to the class
         Me.FileMask = x.FileMask
     End Sub

@@ -134,7 +134,7 @@ Public Class frmMain
             MsgBox("Search Complete. " & TotalMatchCount & " matches found", MsgBoxStyle.Information, "Completed")
         End If
     End Sub
-    Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         bolCancel = True
     End Sub
     Private Sub OpenSearchFile()
@@ -168,9 +168,10 @@ Public Class frmMain
         SaveFileDialog1.Filter = "Global Search and Replace Search (*.gsr)|*.gsr"
         SaveFileDialog1.CheckPathExists() = True
         SaveFileDialog1.InitialDirectory = Application.StartupPath
+        SaveFileDialog1.FileName = ""
         SaveFileDialog1.ShowDialog()
 
-        ' When the dialog is cancelled, FileName stays empty and nothing is written.
+        ' FileName is cleared before the dialog, so a cancelled dialog leaves it empty and nothing is written.
         If SaveFileDialog1.FileName <> "" Then
             Dim Search As New SearchSettings(txtStartPath.Text, chkSubDirs.Checked(), cboFileMask.Text, txtSearchText.Text, txtReplaceText.Text, chkRegEx.Checked(), chkMultiLine.Checked(), chkMatchCase.Checked())
             With Search
@@ -228,7 +229,7 @@ Public Class frmMain
                     sFile = sr.ReadToEnd()
                     sr.Close()
 
-                    MatchMatches = Regex.Matches(sFile, txtSearchText.Text)
+                    MatchMatches = Regex.Matches(sFile, txtSearchText.Text, GetRegexOptions)
 
                     If MatchMatches.Count > 0 Then
                         Results.FileName = strFile

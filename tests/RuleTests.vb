@@ -1,0 +1,50 @@
+Imports SearchAndReplace
+
+' The rules and error paths that the jobs rest on.
+Public Class RuleTests
+    Inherits FolderFixture
+
+    <Test>
+    Public Sub Search_MissingStartFolderGivesAnErrorAndNoResult()
+        Dim p As New Program(Path.Combine(folder, "missing"), "*.txt", "hello")
+        p.Click(p.Form.cmdSearch)
+        CollectionAssert.AreEqual({"Error"}, p.Captions)
+        Assert.IsEmpty(p.Rows)
+    End Sub
+
+    <Test>
+    Public Sub Search_CountsOccurrencesWithoutOverlap()
+        File.WriteAllText(Path.Combine(folder, "b.txt"), "aaaa")
+        Dim p As New Program(folder, "b.txt", "aa")
+        p.Click(p.Form.cmdSearch)
+        CollectionAssert.AreEqual({"b.txt=2"}, p.Rows)
+    End Sub
+
+    <Test>
+    Public Sub FileMaskHistory_KeepsEachMaskOnceComparingCase()
+        Dim p As New Program(folder, "*.txt", "hello")
+        p.Click(p.Form.cmdSearch)
+        p.Click(p.Form.cmdSearch)
+        p.Form.cboFileMask.Text = "*.TXT"
+        p.Click(p.Form.cmdSearch)
+        CollectionAssert.AreEqual({"*.txt", "*.TXT"}, p.Form.cboFileMask.Items)
+        Assert.AreEqual("*.TXT", p.Form.cboFileMask.Text)
+    End Sub
+
+    <Test>
+    Public Sub OpenSearch_CancelledDialogLoadsNothing()
+        Dim p As New Program(folder, "*.txt", "hello")
+        p.Answer = Function(f) DialogResult.Cancel
+        p.Menu("Open Search")
+        Assert.AreEqual({folder, "*.txt", "hello"}, {p.Form.txtStartPath.Text, p.Form.cboFileMask.Text, p.Form.txtSearchText.Text})
+    End Sub
+
+    <Test>
+    Public Sub MyFileIO_UnreadableFileAndMissingFolderThrow()
+        Dim bad = Path.Combine(folder, "b.txt")
+        Dim load = Assert.Throws(Of ApplicationException)(Sub() Call New SearchSettings().LoadFromXML(bad))
+        Assert.AreEqual("Could not load Settings", load.Message)
+        Dim search As New SearchSettings With {.filename = Path.Combine(folder, "missing", "my.gsr")}
+        Assert.AreEqual("Could not save Settings", Assert.Throws(Of ApplicationException)(AddressOf search.SaveToXML).Message)
+    End Sub
+End Class
