@@ -31,7 +31,7 @@ Public MustInherit Class MyFileIO(Of T)
         Try
             Return New System.IO.FileStream(_filename, System.IO.FileMode.Create, System.IO.FileAccess.Write, System.IO.FileShare.None)
         Catch ex As Exception
-            Return Nothing
+            Throw
         End Try
     End Function
     Private Function GetFileStreamForReading() As System.IO.Stream
@@ -39,12 +39,13 @@ Public MustInherit Class MyFileIO(Of T)
     End Function
     Private Sub Save()
         Try
-            Dim stream As System.IO.Stream = GetFileStreamForWriting()
-            ' The serializer is built for T but writes Me, so a subclass must declare itself as T,
-            ' e.g. Class Foo Inherits MyFileIO(Of Foo).
-            Dim x As New System.Xml.Serialization.XmlSerializer(GetType(T))
-            x.Serialize(stream, Me)
-            stream.Close()
+            Using stream As System.IO.Stream = GetFileStreamForWriting()
+                ' The serializer is built for T but writes Me, so a subclass must declare itself as T,
+                ' e.g. Class Foo Inherits MyFileIO(Of Foo).
+                Dim x As New System.Xml.Serialization.XmlSerializer(GetType(T))
+                x.Serialize(stream, Me)
+                stream.Close()
+            End Using
         Catch ex As Exception
 
             Throw New ApplicationException("Could not save Settings", ex)
