@@ -37,7 +37,10 @@ Public Class JobTests
         p.Form.chkMatchCase.Checked = True
         p.Click(p.Form.cmdSearch)
         CollectionAssert.AreEquivalent({"a.txt=1", "c.vb=1"}, p.Rows)
-        CollectionAssert.AreEqual({"Completed", "Completed"}, p.Captions)
+        p.Form.txtSearchText.Text = ""
+        p.Click(p.Form.cmdSearch)
+        CollectionAssert.AreEquivalent({"a.txt=0", "b.txt=0", "c.vb=0"}, p.Rows)
+        CollectionAssert.AreEqual({"Completed", "Completed", "Completed"}, p.Captions)
     End Sub
 
     <Test>

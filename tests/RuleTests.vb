@@ -39,6 +39,13 @@ Public Class RuleTests
         Assert.AreEqual({folder, "*.txt", "hello"}, {p.Form.txtStartPath.Text, p.Form.cboFileMask.Text, p.Form.txtSearchText.Text})
     End Sub
 
+    <Test, Timeout(10000)>
+    Public Sub IsNumeric_AcceptsNumbersAndAnswersALongRunOfDigitsAtOnce()
+        Dim iso As New MyIsoStorage
+        Assert.AreEqual({True, True, True, False}, {iso.IsNumeric("1,234.5"), iso.IsNumeric(".5"), iso.IsNumeric("1E+5"), iso.IsNumeric("1e5")})
+        Assert.IsFalse(iso.IsNumeric(New String("1"c, 40) & "x"))
+    End Sub
+
     <Test>
     Public Sub MyFileIO_UnreadableFileAndMissingFolderThrow()
         Dim bad = Path.Combine(folder, "b.txt")

@@ -211,7 +211,7 @@ Public Class MyIsoStorage
         ' Accepts an optional sign, digits with optional commas, an optional decimal point and an
         ' exponent that must carry a sign. "1,234.5", ".5" and "1E+5" match, but "1e5" does not. A
         ' Nothing input makes Match throw instead of returning False.
-        Dim onlyNumbers As Regex = New Regex("(^[-+]?\d+(,?\d*)*\.?\d*([Ee][-+]\d*)?$)|(^[-+]?\d?(,?\d*)*\.\d+([Ee][-+]\d*)?$)")
+        Dim onlyNumbers As Regex = New Regex("(^[-+]?\d[\d,]*(\.\d*)?([Ee][-+]\d*)?$)|(^[-+]?[\d,]*\.\d+([Ee][-+]\d*)?$)")
         Return onlyNumbers.Match(inputString).Success
 
     End Function

@@ -162,6 +162,7 @@ Public Class frmMain
             End If
         Catch ex As Exception
             'error opening search file
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Error")
         End Try
     End Sub
     Private Sub SaveSearchFile()
@@ -187,11 +188,12 @@ Public Class frmMain
         Dim CompareType As Integer
         Dim Recursive As Microsoft.VisualBasic.FileIO.SearchOption
         Dim Files() As String
-        Dim LastTick As Single
-        Dim FirstTick As Single
+        Dim LastTick As Long
+        Dim FirstTick As Long
         Dim TotalMatchCount As Integer
         Dim sr As System.IO.StreamReader
         Dim MatchMatches As MatchCollection
+        Dim FileEncoding As System.Text.Encoding
 
         FirstTick = Environment.TickCount
         FileArray = New Microsoft.VisualBasic.Collection
@@ -224,9 +226,10 @@ Public Class frmMain
             If chkRegEx.Checked Then
                 For Each strFile As String In My.Computer.FileSystem.GetFiles(txtStartPath.Text, Recursive, Files)
 
-                    sr = New System.IO.StreamReader(strFile)
+                    sr = New System.IO.StreamReader(strFile, New System.Text.UTF8Encoding(False), True)
                     Dim Results As New FileResults
                     sFile = sr.ReadToEnd()
+                    FileEncoding = sr.CurrentEncoding
                     sr.Close()
 
                     MatchMatches = Regex.Matches(sFile, txtSearchText.Text, GetRegexOptions)
@@ -241,7 +244,7 @@ Public Class frmMain
                             Dim NewFile As String
                             NewFile = Regex.Replace(sFile, txtSearchText.Text, txtReplaceText.Text, GetRegexOptions)
                             sFile = NewFile
-                            SaveContents(sFile, strFile)
+                            SaveContents(sFile, strFile, FileEncoding)
                         End If
 
                         TotalMatchCount += Results.Matches
@@ -263,9 +266,10 @@ Public Class frmMain
 
                 For Each MatchingFile As String In My.Computer.FileSystem.FindInFiles(txtStartPath.Text, txtSearchText.Text, Not (chkMatchCase.Checked), Recursive, Files)
 
-                    sr = New System.IO.StreamReader(MatchingFile)
+                    sr = New System.IO.StreamReader(MatchingFile, New System.Text.UTF8Encoding(False), True)
                     Dim Results As New FileResults
                     sFile = sr.ReadToEnd()
+                    FileEncoding = sr.CurrentEncoding
                     sr.Close()
 
                     Results.FileName = MatchingFile
@@ -277,7 +281,7 @@ Public Class frmMain
                         ' Start 1 and count -1 replace every occurrence, using the same comparison
                         ' as the count.
                         sFile = Replace(sFile, txtSearchText.Text, txtReplaceText.Text, 1, -1, CompareType)
-                        SaveContents(sFile, MatchingFile)
+                        SaveContents(sFile, MatchingFile, FileEncoding)
                     End If
 
                     TotalMatchCount += Results.Matches
@@ -316,7 +320,8 @@ Public Class frmMain
         Dim lPos As Integer = 1
         Try
             ' InStr is 1-based and returns 0 when not found. Each next search starts just past the
-            ' previous match.
+            ' previous match. An empty search string would never advance, so it counts no matches.
+            If SearchString = "" Then Return Count
             lPos = InStr(lPos, SourceString, SearchString, Compare)
             Do While lPos > 0
                 Count = Count + 1
@@ -356,9 +361,10 @@ Public Class frmMain
         Return Options
 
     End Function
-    Private Sub SaveContents(ByVal Contents As String, ByVal path As String)
-        ' Append is False, so the whole file is overwritten with the new contents.
-        Using writer As New System.IO.StreamWriter(path, False)
+    Private Sub SaveContents(ByVal Contents As String, ByVal path As String, ByVal FileEncoding As System.Text.Encoding)
+        ' Append is False, so the whole file is overwritten with the new contents, in the encoding
+        ' it was read with.
+        Using writer As New System.IO.StreamWriter(path, False, FileEncoding)
             writer.Write(Contents)
             writer.Close()
         End Using
