@@ -2,16 +2,16 @@ Imports System.IO.IsolatedStorage
 Imports FormValidation
 
 Public Class frmActivation
-    Dim tmp As New Validator
+    Dim objValidator As New Validator
     Private Sub frmActivation_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Me.Dispose()
     End Sub
 
 
     Private Sub frmActivation_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        tmp.SetErrorProvider = ErrorProvider1
-        tmp.Add(txtEmail, FormValidation.Validator.ControlType.TextBox, "^[a-z0-9_\-]+(\.[_a-z0-9\-]+)*@([_a-z0-9\-]+\.)+([a-z]{2}|aero|arpa|biz|com|coop|edu|gov|info|int|jobs|mil|museum|name|nato|net|org|pro|travel)$", "Invalid email address")
-        tmp.Add(txtSerialNumber, FormValidation.Validator.ControlType.TextBox)
+        objValidator.SetErrorProvider = ErrorProvider1
+        objValidator.Add(txtEmail, FormValidation.Validator.ControlType.TextBox, "^[a-z0-9_\-]+(\.[_a-z0-9\-]+)*@([_a-z0-9\-]+\.)+([a-z]{2}|aero|arpa|biz|com|coop|edu|gov|info|int|jobs|mil|museum|name|nato|net|org|pro|travel)$", "Invalid email address")
+        objValidator.Add(txtSerialNumber, FormValidation.Validator.ControlType.TextBox)
         'Load up already activated info
         Dim objStorage As MyIsoStorage = New MyIsoStorage()
         If objStorage.ReadFile() Then
@@ -29,7 +29,7 @@ Public Class frmActivation
 
     Private Sub cmdActivate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdActivate.Click
         ErrorProvider1.Clear()
-        If tmp.IsValid Then
+        If objValidator.IsValid Then
             Cursor = Cursors.WaitCursor
             Using objActivation As New gsractivation.activation()
                 lblStatus.Text = "Connnecting to server..."
