@@ -162,8 +162,7 @@ Public Class MyIsoStorage
                     xtr.XmlResolver = Nothing
                     ' Read one node in the UserSettingsXML.xml file at a time.
                     Do While xtr.Read()
-                        Dim tempStr As String = xtr.Name
-                        Select Case tempStr
+                        Select Case xtr.Name
                             Case "Email"
                                 Me.Email = xtr.ReadString()
                             Case "SerialNumber"

@@ -96,7 +96,7 @@ Public Class SearchSettings
     End Sub
 
     ' Constructor
-    Public Sub New(ByVal strStartPath As String, ByVal bolSubDirs As Boolean, ByVal strFileMask As String, ByVal strSearchText As String, ByVal strReplaceText As String, ByVal bolRegex As Boolean, ByVal bolMultiLine As Boolean, ByVal bolMatchCase As String)
+    Public Sub New(ByVal strStartPath As String, ByVal bolSubDirs As Boolean, ByVal strFileMask As String, ByVal strSearchText As String, ByVal strReplaceText As String, ByVal bolRegex As Boolean, ByVal bolMultiLine As Boolean, ByVal bolMatchCase As Boolean)
         _startpath = strStartPath
         _subdirs = bolSubDirs
         _filemask = strFileMask
@@ -104,7 +104,7 @@ Public Class SearchSettings
         _replacetext = strReplaceText
         _regex = bolRegex
         _multiline = bolMultiLine
-        _matchcase = CBool(bolMatchCase)
+        _matchcase = bolMatchCase
     End Sub
 
     ''' <summary>

@@ -50,7 +50,7 @@ Public Class frmMain
         End With
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Infragistics.Win.AppStyling.StyleManager.Office2007ColorScheme = Infragistics.Win.Office2007ColorScheme.Silver
         Me.Text = My.Application.Info.Title
         ' The command line is used as the start path only when the whole string names an existing
@@ -62,10 +62,8 @@ Public Class frmMain
     End Sub
 
     Private Sub UltraToolbarsManager1_ToolClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs) Handles UltraToolbarsManager1.ToolClick
-        Dim ToolKey As String
         ' Keys are lowercased, so the cases below must be written in lowercase.
-        ToolKey = e.Tool.Key.ToLower
-        Select Case ToolKey
+        Select Case e.Tool.Key.ToLower
             Case "clear file masks"
                 ' Unbinding empties the combo rows, so the save below stores an empty mask list.
                 cboFileMask.DataSource = Nothing
@@ -92,13 +90,13 @@ Public Class frmMain
     Private Sub cmdBrowseStartPath_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBrowseStartPath.Click
         FolderBrowserDialog1.ShowDialog()
         ' SelectedPath keeps its earlier value when the dialog is cancelled.
-        If FolderBrowserDialog1.SelectedPath.ToString <> "" Then
+        If FolderBrowserDialog1.SelectedPath <> "" Then
             txtStartPath.Text = FolderBrowserDialog1.SelectedPath
         End If
     End Sub
 
     Private Sub cmdSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSearch.Click
-        Dim TotalMatchCount As String
+        Dim TotalMatchCount As Single
         UltraTabControl1.SelectedTab = UltraTabPageControl2.Tab
         ' Lets the Results tab paint before the search blocks the UI thread.
         Application.DoEvents()
@@ -106,13 +104,13 @@ Public Class frmMain
         TotalMatchCount = SearchForFiles(False)
         Me.Cursor = Cursors.Arrow
 
-        If CType(TotalMatchCount, Double) >= 0 Then
+        If TotalMatchCount >= 0 Then
             MsgBox("Search Complete. " & TotalMatchCount & " matches found", MsgBoxStyle.Information, "Completed")
         End If
     End Sub
 
     Private Sub cmdSearchReplace_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSearchReplace.Click
-        Dim TotalMatchCount As String
+        Dim TotalMatchCount As Single
         ' An empty replacement deletes every match, so confirmation is asked first.
         If txtReplaceText.Text = "" Then
             If MsgBox("The replace field is blank. If you continue, all matches will be removed.", MsgBoxStyle.YesNo, "Are You Sure") = MsgBoxResult.No Then
@@ -126,7 +124,7 @@ Public Class frmMain
         TotalMatchCount = SearchForFiles(True)
         Me.Cursor = Cursors.Arrow
 
-        If CType(TotalMatchCount, Double) >= 0 Then
+        If TotalMatchCount >= 0 Then
             ' The search still runs and counts when not activated; only the rewrite is skipped.
             If IsActivated() = False Then
                 MsgBox("Replace is available only when activated", MsgBoxStyle.Exclamation, "Not Activated")
@@ -185,7 +183,7 @@ Public Class frmMain
 
         Dim FileArray As Microsoft.VisualBasic.Collection
         Dim sFile As String
-        Dim CompareType As Integer
+        Dim CompareType As CompareMethod
         Dim Recursive As Microsoft.VisualBasic.FileIO.SearchOption
         Dim Files() As String
         Dim LastTick As Long
@@ -241,9 +239,7 @@ Public Class frmMain
                         ' Files are rewritten in place only for Replace on an activated copy.
                         ' Otherwise matches are only counted.
                         If bolReplace And IsActivated() Then
-                            Dim NewFile As String
-                            NewFile = Regex.Replace(sFile, txtSearchText.Text, txtReplaceText.Text, GetRegexOptions)
-                            sFile = NewFile
+                            sFile = Regex.Replace(sFile, txtSearchText.Text, txtReplaceText.Text, GetRegexOptions)
                             SaveContents(sFile, strFile, FileEncoding)
                         End If
 
@@ -275,7 +271,7 @@ Public Class frmMain
                     Results.FileName = MatchingFile
                     ' Counts non-overlapping occurrences. For example, "aa" in "aaaa" counts 2,
                     ' not 3.
-                    Results.Matches = CountInstances(sFile, txtSearchText.Text, CType(CompareType, CompareMethod))
+                    Results.Matches = CountInstances(sFile, txtSearchText.Text, CompareType)
 
                     If bolReplace And IsActivated() Then
                         ' Start 1 and count -1 replace every occurrence, using the same comparison
